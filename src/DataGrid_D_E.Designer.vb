@@ -1,0 +1,17 @@
+Partial Class DataGrid_d_e
+    Inherits System.Windows.Forms.DataGrid
+
+    'Control 重写 Dispose 以清理组件列表。
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows 窗体设计器所必需的
+    Private components As System.ComponentModel.IContainer
+
+End Class
