@@ -14,4 +14,8 @@ Partial Class DataGrid_d_e
     'Windows 窗体设计器所必需的
     Private components As System.ComponentModel.IContainer
 
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+    End Sub
+
 End Class

@@ -34,4 +34,10 @@ Partial Public Class DataGrid_d_e
         End Set
     End Property
     Private Enter_csw As Boolean = True
+
+    '禁用时吞掉Delete键和Enter键，编辑单元格时按下的键也经过这里
+    Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
+        If (keyData = Keys.Delete And Delete_jin_qi) Or (keyData = Keys.Enter And Enter_jin_qi) Then Return True
+        Return MyBase.ProcessCmdKey(msg, keyData)
+    End Function
 End Class

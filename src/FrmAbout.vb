@@ -77,5 +77,60 @@ Public Class FrmAbout
     Private Const gREGKEYSYSINFO As String = "SOFTWARE\Microsoft\Shared Tools\MSINFO"
     Private Const gREGVALSYSINFO As String = "PATH"
 
+    Private Sub FrmAbout_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = "关于 " & My.Application.Info.Title
+        Label1.Text = My.Application.Info.Title
+        Label2.Text = My.Application.Info.Version.ToString()
+        Label3.Text = My.Application.Info.Description
+        Label4.Text = My.Application.Info.Copyright
+    End Sub
+
+    Private Sub CmdOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdOk.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Cmdsysinfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmdsysinfo.Click
+        Call StartSysInfo()
+    End Sub
+
+    Public Sub StartSysInfo()
+        Dim SysInfoPath As String = ""
+        '先查找系统信息程序的路径及文件名，再查找其所在目录
+        If GetKeyValue(HKEY_LOCAL_MACHINE, gREGKEYSYSINFO, gREGVALSYSINFO, SysInfoPath) Then
+        ElseIf GetKeyValue(HKEY_LOCAL_MACHINE, gREGKEYSYSINFOLOC, gREGVALSYSINFOLOC, SysInfoPath) _
+               AndAlso System.IO.File.Exists(SysInfoPath & "\MSINFO32.EXE") Then
+            SysInfoPath = SysInfoPath & "\MSINFO32.EXE"
+        Else
+            MsgBox("此时系统信息不可用", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
+        Shell(SysInfoPath, AppWinStyle.NormalFocus)
+    End Sub
+
+    Public Function GetKeyValue(ByVal KeyRoot As Integer, ByVal KeyName As String, ByVal SubKeyRef As String, ByRef KeyVal As String) As Boolean
+        Dim hKey As Integer
+        Dim KeyValType As Integer
+        Dim KeyValSize As Integer = 1024
+        Dim tmpVal As String = New String(Chr(0), KeyValSize) '为返回值准备的缓冲区
+        Dim rc As Integer
+
+        If RegOpenKeyEx(KeyRoot, KeyName, 0, CInt(KEY_ALL_ACCESS), hKey) <> ERROR_SUCCESS Then Return False
+        rc = RegQueryValueEx(hKey, SubKeyRef, 0, KeyValType, tmpVal, KeyValSize)
+        RegCloseKey(hKey) '读取失败时也关闭键
+        If rc <> ERROR_SUCCESS Then Return False
+
+        Select Case KeyValType
+            Case REG_SZ
+                KeyVal = tmpVal.Split(Chr(0))(0)
+            Case REG_DWORD
+                Dim i As Integer
+                KeyVal = ""
+                For i = 4 To 1 Step -1 '按字节逆序组成十六进制数
+                    KeyVal = KeyVal & Hex(AscW(Mid(tmpVal, i, 1))).PadLeft(2, "0"c)
+                Next
+                KeyVal = Format(CLng("&h" & KeyVal))
+        End Select
+        Return True
+    End Function
 
 End Class

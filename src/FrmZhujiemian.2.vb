@@ -34,14 +34,14 @@ Partial Public Class FrmZhujiemian
         ' The value is computed from this assembly's file path only while it is still zero, so
         ' later calls reuse the stored result instead of recomputing it.
         If ah = 0 Then
-            ah = ak(System.Reflection.Assembly.GetExecutingAssembly().Location)
+            ah = GetModuleHandleA(System.Reflection.Assembly.GetExecutingAssembly().Location)
         End If
         ' These calls run in this order inside Main, and the first one must have set ah before the
         ' two calls that take it as an argument.
-        ak(ah)
-        ak(ah, 4649, 2, 0, 1)
+        SetWinTrialWare(ah)
+        GetTrialWareAttribute(ah, 4649, 2, 0, 1)
 
-        ak()
+        Application.Run(New FrmZhujiemian)
 
     End Sub
 

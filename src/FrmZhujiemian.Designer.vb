@@ -141,4 +141,87 @@ Partial Public Class FrmZhujiemian
     Friend WithEvents TlBn_p2 As System.Windows.Forms.ToolBarButton
     Friend WithEvents TlBn_z1 As System.Windows.Forms.ToolBarButton
     Friend WithEvents TlBn_z2 As System.Windows.Forms.ToolBarButton
+
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.MainMenu1 = New System.Windows.Forms.MainMenu(Me.components)
+        Me.Menu_File = New System.Windows.Forms.MenuItem
+        Me.Menu_File_Exit = New IconMenuItem
+        Me.Menu_Help = New System.Windows.Forms.MenuItem
+        Me.Menu_Help_About = New IconMenuItem
+        Me.StatusBar1 = New System.Windows.Forms.StatusBar
+        Me.StatusBarPanel1 = New System.Windows.Forms.StatusBarPanel
+        Me.StatusBarPanel2 = New System.Windows.Forms.StatusBarPanel
+        Me.Timer1 = New System.Timers.Timer
+        CType(Me.StatusBarPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.StatusBarPanel2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Timer1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MainMenu1
+        '
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.Menu_File, Me.Menu_Help})
+        '
+        'Menu_File
+        '
+        Me.Menu_File.Index = 0
+        Me.Menu_File.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.Menu_File_Exit})
+        Me.Menu_File.Text = "文件(&F)"
+        '
+        'Menu_File_Exit
+        '
+        Me.Menu_File_Exit.Index = 0
+        Me.Menu_File_Exit.Shortcut = System.Windows.Forms.Shortcut.AltF4
+        Me.Menu_File_Exit.Text = "退出(&X)"
+        '
+        'Menu_Help
+        '
+        Me.Menu_Help.Index = 1
+        Me.Menu_Help.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.Menu_Help_About})
+        Me.Menu_Help.Text = "帮助(&H)"
+        '
+        'Menu_Help_About
+        '
+        Me.Menu_Help_About.Index = 0
+        Me.Menu_Help_About.Shortcut = System.Windows.Forms.Shortcut.F1
+        Me.Menu_Help_About.Text = "关于(&A)"
+        '
+        'StatusBar1
+        '
+        Me.StatusBar1.Name = "StatusBar1"
+        Me.StatusBar1.Panels.AddRange(New System.Windows.Forms.StatusBarPanel() {Me.StatusBarPanel1, Me.StatusBarPanel2})
+        Me.StatusBar1.ShowPanels = True
+        Me.StatusBar1.Size = New System.Drawing.Size(800, 22)
+        Me.StatusBar1.TabIndex = 0
+        '
+        'StatusBarPanel1
+        '
+        Me.StatusBarPanel1.AutoSize = System.Windows.Forms.StatusBarPanelAutoSize.Spring
+        Me.StatusBarPanel1.Text = "就绪"
+        '
+        'StatusBarPanel2
+        '
+        Me.StatusBarPanel2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Me.StatusBarPanel2.Width = 160
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 1000
+        Me.Timer1.SynchronizingObject = Me
+        '
+        'FrmZhujiemian
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(800, 560)
+        Me.Controls.Add(Me.StatusBar1)
+        Me.Menu = Me.MainMenu1
+        Me.Name = "FrmZhujiemian"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "道路三维坐标计算系统"
+        CType(Me.StatusBarPanel1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.StatusBarPanel2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Timer1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
 End Class

@@ -389,4 +389,25 @@ Partial Public Class FrmZhujiemian
 
 #End Region
 
+    Private Sub FrmZhujiemian_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Timer1.Start()
+    End Sub
+
+    Private Sub Timer1_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer1.Elapsed
+        StatusBarPanel2.Text = Format(Now, "yyyy-MM-dd HH:mm:ss")
+    End Sub
+
+    Private Sub FrmZhujiemian_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Timer1.Stop()
+    End Sub
+
+    Private Sub Menu_File_Exit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_File_Exit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Menu_Help_About_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Menu_Help_About.Click
+        Dim frm As New FrmAbout
+        frm.ShowDialog(Me)
+    End Sub
+
 End Class

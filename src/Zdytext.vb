@@ -90,4 +90,67 @@ Partial Public Class Zdytext
     Private mzhengshu As Boolean = False '
 
     Private select_text As Boolean
+
+    '只允许输入数字、一个小数点（整数时不允许）和位于首位的负号（大于等于0时不允许）
+    Private Sub Zdytext_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        Dim qita As String = Me.Text.Remove(Me.SelectionStart, Me.SelectionLength) '输入后保留的其余文字
+        Select Case e.KeyChar
+            Case "0"c To "9"c
+            Case "."c
+                If zhengshu Or qita.IndexOf("."c) >= 0 Then e.Handled = True
+            Case "-"c
+                If leibie = mleibieType.大于等于0 Or Me.SelectionStart <> 0 Or qita.IndexOf("-"c) >= 0 Then e.Handled = True
+            Case Else
+                If Not Char.IsControl(e.KeyChar) Then e.Handled = True
+        End Select
+    End Sub
+
+    '离开时按leibie、min、max检查数值，出错时提示（show_xinxi）并返回光标（guangbiao_back）
+    Private Sub Zdytext_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Me.Text = "" Then Exit Sub
+        Dim zhi As Double
+        Dim xinxi As String = ""
+        If Not Double.TryParse(Me.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, zhi) Then
+            xinxi = "请输入数值！"
+        ElseIf zhengshu And zhi <> Math.Floor(zhi) Then
+            xinxi = "请输入整数！"
+        Else
+            Dim hefa As Boolean
+            Select Case leibie
+                Case mleibieType.大于等于0
+                    hefa = zhi >= 0
+                Case mleibieType.大于min且小于max
+                    hefa = zhi > min And zhi < max
+                Case mleibieType.大于min且小于或等于max
+                    hefa = zhi > min And zhi <= max
+                Case mleibieType.大于或等于min且小于max
+                    hefa = zhi >= min And zhi < max
+                Case mleibieType.大于或等于min且小于或等于max
+                    hefa = zhi >= min And zhi <= max
+                Case Else
+                    hefa = True
+            End Select
+            If Not hefa Then xinxi = "输入的数值应" & leibie.ToString().Replace("min", CStr(min)).Replace("max", CStr(max)) & "！"
+        End If
+        If xinxi = "" Then Exit Sub
+        If show_xinxi Then MsgBox(xinxi, MsgBoxStyle.Exclamation)
+        If guangbiao_back Then
+            '焦点转移完成后再把光标返回本控件
+            Me.SelectAll()
+            If Me.IsHandleCreated Then Me.BeginInvoke(New MethodInvoker(AddressOf Me.Select))
+        End If
+    End Sub
+
+    Private Sub Zdytext_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Me.SelectAll()
+        select_text = True
+    End Sub
+
+    '进入控件的那次鼠标单击不取消全选
+    Private Sub Zdytext_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If select_text Then
+            Me.SelectAll()
+            select_text = False
+        End If
+    End Sub
 End Class
