@@ -15,7 +15,7 @@ Public Class ZdytextTests
             Text = value
             [Select](0, 0)
             OnValidated(EventArgs.Empty)
-            Return value <> "" AndAlso SelectionLength = value.Length
+            Return SelectionLength = value.Length
         End Function
     End Class
 
@@ -60,7 +60,6 @@ Public Class ZdytextTests
     <InlineData(mleibieType.大于或等于min且小于或等于max, "10.01", True)>
     <InlineData(mleibieType.无, "-1000", False)>
     <InlineData(mleibieType.无, "-", True)>
-    <InlineData(mleibieType.无, "", False)>
     Public Sub Validated_checks_the_value_against_leibie_min_and_max(ByVal leibie As mleibieType, ByVal value As String, ByVal isError As Boolean)
         Dim box As New Box With {.leibie = leibie, .min = 1, .max = 10, .guangbiao_back = True}
         Assert.Equal(isError, box.LeaveWithError(value))
@@ -76,7 +75,7 @@ Public Class ZdytextTests
     End Sub
 
     <Fact>
-    Public Sub On_an_error_the_cursor_returns_only_with_guangbiao_back()
+    Public Sub On_an_error_the_cursor_returns_only_with_guangbiao_back_and_an_empty_box_passes()
         Using frm As New Form
             Dim box As New Zdytext With {.leibie = mleibieType.大于min且小于max, .min = 0, .max = 100}
             Dim other As New TextBox With {.Top = 40}
@@ -85,16 +84,16 @@ Public Class ZdytextTests
             frm.Show()
             Application.DoEvents()
 
-            For Each back As Boolean In {True, False}
-                box.guangbiao_back = back
+            For Each test As Tuple(Of String, Boolean, Boolean) In {Tuple.Create("150", True, True), Tuple.Create("150", False, False), Tuple.Create("", True, False)}
+                box.Text = test.Item1
+                box.guangbiao_back = test.Item2
                 box.Focus()
                 Application.DoEvents()
                 Assert.True(box.Focused)
-                box.Text = "150"
                 other.Focus()
                 Application.DoEvents()
-                Assert.Equal(back, box.Focused)
-                If back Then Assert.Equal(3, box.SelectionLength)
+                Assert.Equal(test.Item3, box.Focused)
+                If test.Item3 Then Assert.Equal(3, box.SelectionLength)
             Next
         End Using
     End Sub
