@@ -21,7 +21,7 @@ Module Gongyongdaima_1
     ''' PaperSize uses hundredths of an inch: 1169 x 1654 is 11.69 x 16.54 inches.
     ''' </summary>
     Public Paper_A3 As New PaperSize("A3", 1169, 1654)
-    Public Paper_A4 = New PaperSize("A4", 837, 1169)
+    Public Paper_A4 = New PaperSize("A4", 827, 1169)
 
     Public Qidianzhuanghao As Double                 '起点桩号  
     Public Zhongdianzhuanghao_duanlian As Double      '断链终点相连接的起点桩号

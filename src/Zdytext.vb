@@ -67,7 +67,7 @@ Partial Public Class Zdytext
     End Property
     Private mshow_xinxi As Boolean = False '默认为False
 
-    <Description("出错是否返回，当为False时不返回，为True时返回"), Category("自定义"), DefaultValue(True)> _
+    <Description("出错是否返回，当为False时不返回，为True时返回"), Category("自定义"), DefaultValue(False)> _
        Public Property guangbiao_back() As Boolean
         Get
             Return Me.mguangbiao_back

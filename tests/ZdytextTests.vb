@@ -95,6 +95,11 @@ Public Class ZdytextTests
                 Assert.Equal(test.Item3, box.Focused)
                 If test.Item3 Then Assert.Equal(3, box.SelectionLength)
             Next
+
+            ' The form designer writes guangbiao_back only when it differs from its default.
+            Dim prop As System.ComponentModel.PropertyDescriptor = System.ComponentModel.TypeDescriptor.GetProperties(box)("guangbiao_back")
+            Assert.True(prop.ShouldSerializeValue(box))
+            Assert.False(prop.ShouldSerializeValue(New Zdytext))
         End Using
     End Sub
 
