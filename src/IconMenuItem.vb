@@ -91,8 +91,7 @@ Partial Public Class IconMenuItem
    ''' </summary>
    Protected ReadOnly Property ShortCutText() As String
       Get
-         If ShortCut <> ShortCut.None AndAlso _
-            ShortCut <> System.Windows.Forms.Shortcut.None Then
+         If ShortCut <> Shortcut.None Then
             Return GetShortCutText(ShortCut)
          Else
             Return ""
